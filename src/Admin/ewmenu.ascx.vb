@@ -1,0 +1,3 @@
+Partial Public Class ewmenu
+    Inherits UserControl
+End Class

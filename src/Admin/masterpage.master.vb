@@ -1,0 +1,3 @@
+Partial Public Class masterpage
+    Inherits System.Web.UI.MasterPage
+End Class

@@ -1,0 +1,1 @@
+CREATE TABLE BookingClients (ClientMail TEXT PRIMARY KEY);
