@@ -110,7 +110,7 @@ Namespace ASP
             page.CodePage = 65001
             page.MasterPageFile = "masterpage.master"
             Me.InitializeCulture()
-            Me.AddContentTemplate("Content", CType(New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf BuildControlContent)), ITemplate))
+            Me.AddContentTemplate("Content", New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf BuildControlContent)))
             Dim parser As IParserAccessor = page
             parser.AddParsedSubObject(New LiteralControl(vbCrLf))
         End Sub
